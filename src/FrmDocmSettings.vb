@@ -79,6 +79,7 @@ Public Class FrmDocmSettings
                 Label2.Text = (C1DokumenttypStatus.Columns(0).Value).ToString
                 Label5.Text = "(nicht vorhanden)"
                 TextBox1.Text = ""
+                CheckBox1.Checked = False
                 cbboxedoka.Checked = False
                 cbboxoutlook.Checked = False
                 cbboxclm.Checked = False
