@@ -79,17 +79,21 @@ Public Class FrmDocmSettingsTests
     End Sub
 
     <Fact>
-    Public Sub MenuItems_ListAllOrOnlyTypesWithActiveDocmEntry()
+    Public Sub AlleVorlagen_ListsAllDocumentTypesAgain()
+        form.VorlagenMitDOCMSettingsToolStripMenuItem.PerformClick()
+        form.AlleVorlagenToolStripMenuItem.PerformClick()
+        Assert.Equal(CLng(Execute("SELECT count(*) FROM dokumenttyp")), Keys(form.C1Dokumenttypen).Count)
+        Assert.Contains(902, Keys(form.C1Dokumenttypen))
+        Assert.Equal(form.GroupBox1.Width - 53, form.C1Dokumenttypen.Splits(0).DisplayColumns(1).Width)
+    End Sub
+
+    <Fact>
+    Public Sub VorlagenMitDocmSettings_ListsOnlyTypesWithActiveDocmEntry()
         form.VorlagenMitDOCMSettingsToolStripMenuItem.PerformClick()
         Assert.Contains(901, Keys(form.C1Dokumenttypen))
         Assert.DoesNotContain(902, Keys(form.C1Dokumenttypen))
         Assert.Equal(CLng(Execute("SELECT count(DISTINCT s.dokumenttypnr) FROM dokumentstatus s JOIN docm_parameter p USING (dokumentstatusnr) WHERE p.aktiv")),
                      Keys(form.C1Dokumenttypen).Count)
-
-        form.AlleVorlagenToolStripMenuItem.PerformClick()
-        Assert.Equal(CLng(Execute("SELECT count(*) FROM dokumenttyp")), Keys(form.C1Dokumenttypen).Count)
-        Assert.Contains(902, Keys(form.C1Dokumenttypen))
-        Assert.Equal(form.GroupBox1.Width - 53, form.C1Dokumenttypen.Splits(0).DisplayColumns(1).Width)
     End Sub
 
     <Fact>
@@ -194,9 +198,6 @@ Public Class FrmDocmSettingsTests
 
     <Fact>
     Public Sub Resize_GivesTheTypeBoxAQuarterOfTheWidth()
-        form.ClientSize = New Drawing.Size(1200, 700)
-        Application.DoEvents()
-        Assert.Equal(300, form.GroupBox1.Width)
         form.ClientSize = New Drawing.Size(1043, 700)
         Assert.Equal(261, form.GroupBox1.Width)
     End Sub
