@@ -43,6 +43,7 @@ Public Class DB
     Private Function Fill(ds As DataSet, table As String, sql As String, Optional nr As Integer = 0) As NpgsqlDataAdapter
         Dim adapter As New NpgsqlDataAdapter(sql, connection)
         adapter.SelectCommand.Parameters.AddWithValue("nr", nr)
+        ' The builder gives the adapter its INSERT and UPDATE, derived from the SELECT.
         Dim builder As New NpgsqlCommandBuilder(adapter)
         ds.Tables.Clear()
         adapter.Fill(ds, table)
