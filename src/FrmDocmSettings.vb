@@ -24,8 +24,9 @@ Public Class FrmDocmSettings
     End Sub
 
     ''' <summary>
-    ''' Selecting a document type reloads its statuses and its deletion entry. Any exception is
-    ''' swallowed, leaving the controls as far as they got.
+    ''' Selecting a document type reloads its statuses and its deletion entry. A failed load is
+    ''' reported and locks the deletion group, whose entry is still the previous type's, until a
+    ''' load succeeds; any other exception is swallowed, leaving the controls as far as they got.
     ''' </summary>
     Private Sub C1Dokumenttypen_RowColChange(sender As Object, e As c1.win.c1truedbgrid.RowColChangeEventArgs) Handles C1Dokumenttypen.RowColChange
         Try
@@ -38,29 +39,35 @@ Public Class FrmDocmSettings
 
             'diverse Felder aufzeichnen und ausgeben
             db1.Get_Loeschscript(CInt(C1Dokumenttypen.Columns(0).Value))
+            GroupBox4.Enabled = True
             ' The text "nicht v." is the marker Button4_Click tests to choose insert over update;
             ' both must match exactly.
             If db1.dsDaten.Tables(0).Rows.Count = 0 Then
                 Label8.Text = "nicht v."
                 TextBox2.Text = ""
                 CheckBox2.Checked = False
-                cbboxedoka.Checked = False
-                cbboxoutlook.Checked = False
-                cbboxclm.Checked = False
-                txtBeschreibung.Text = ""
+                cbboxedoka.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("EDOKA").ToString = "1")
+                cbboxoutlook.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("Outlook_Addin").ToString = "1")
+                cbboxclm.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("CLM").ToString = "1")
+                txtBeschreibung.Text = db.dsdatendocm.Tables(0).Rows(0).Item("Beschreibung").ToString
             Else
                 ' Item(0) is the entry key and column 7 the RO flag, stored as 1 or 0 and compared
-                ' as text.
+                ' as text. In both branches the source boxes show the DOCM entry of the status;
+                ' where it has none, Rows(0) throws and they stay cleared by its RowColChange.
                 Label8.Text = db1.dsDaten.Tables(0).Rows(0).Item(0).ToString
                 TextBox2.Text = db1.dsDaten.Tables(0).Rows(0).Item("inhalt")
                 CheckBox2.Checked = (db1.dsDaten.Tables(0).Rows(0).Item(7).ToString = "1")
-                cbboxclm.Checked = (db.dsDaten.Tables(0).Rows(0).Item("CLM").ToString = "1")
-                cbboxedoka.Checked = (db.dsDaten.Tables(0).Rows(0).Item("EDOKA").ToString = "1")
-                cbboxoutlook.Checked = (db.dsDaten.Tables(0).Rows(0).Item("Outlook_Addin").ToString = "1")
-                txtBeschreibung.Text = db.dsDaten.Tables(0).Rows(0).Item("Beschreibung").ToString
+                cbboxclm.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("CLM").ToString = "1")
+                cbboxedoka.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("EDOKA").ToString = "1")
+                cbboxoutlook.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("Outlook_Addin").ToString = "1")
+                txtBeschreibung.Text = db.dsdatendocm.Tables(0).Rows(0).Item("Beschreibung").ToString
             End If
 
 
+        Catch ex As NpgsqlException
+            Label8.Text = ""
+            GroupBox4.Enabled = False
+            MsgBox(ex.Message)
         Catch ex As Exception
 
         End Try
@@ -73,6 +80,7 @@ Public Class FrmDocmSettings
             i = CInt(C1DokumenttypStatus.Columns(0).Value)
 
             db.Get_Dokumentstatus_docm(C1DokumenttypStatus.Columns(0).Value)
+            GroupBox3.Enabled = True
             ' The text "(nicht vorhanden)" is the marker Button1_Click tests to choose insert over
             ' update; Label2 then shows the selected status number instead.
             If db.dsdatendocm.Tables(0).Rows.Count = 0 Then
@@ -98,6 +106,10 @@ Public Class FrmDocmSettings
             End If
 
 
+        Catch ex As NpgsqlException
+            Label5.Text = ""
+            GroupBox3.Enabled = False
+            MsgBox(ex.Message)
         Catch ex As Exception
 
         End Try

@@ -35,6 +35,16 @@ Public Class FrmDocmSettingsTests
         End Using
     End Function
 
+    ''' <summary>Runs the action while the table is renamed, so that loading from it fails.</summary>
+    Private Shared Sub RenamedWhile(table As String, action As Action)
+        Execute($"ALTER TABLE {table} RENAME TO {table}_weg")
+        Try
+            action()
+        Finally
+            Execute($"ALTER TABLE {table}_weg RENAME TO {table}")
+        End Try
+    End Sub
+
     Private Shared Function Keys(grid As DataGridView) As List(Of Integer)
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CInt(r.Cells(0).Value)).ToList()
     End Function
@@ -44,19 +54,22 @@ Public Class FrmDocmSettingsTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Clicks the button, then answers its confirmation by clicking the dialog's button.</summary>
-    Private Sub ClickAndAnswer(button As Button, answer As String)
+    ''' <summary>Does the click, then answers the dialog it opens by clicking the dialog's button.</summary>
+    Private Sub ClickAndAnswer(click As Action, answer As String)
         Dim timer As New Timer With {.Interval = 100}
+        Dim answered As Boolean
         AddHandler timer.Tick,
             Sub()
                 Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot form)
                 If box Is Nothing Then Return
                 timer.Stop()
+                answered = True
                 box.Controls.OfType(Of Button).Single(Function(b) b.Text = answer).PerformClick()
             End Sub
         timer.Start()
-        button.PerformClick()
+        click()
         timer.Dispose()
+        Assert.True(answered, "no dialog was opened")
     End Sub
 
     Private Sub SelectStatus(dokumenttypnr As Integer, statusnr As Integer)
@@ -104,11 +117,15 @@ Public Class FrmDocmSettingsTests
         Assert.Equal("loesche", form.TextBox2.Text)
         Assert.True(form.CheckBox2.Checked)
 
+        Execute("UPDATE docm_parameter SET aktiv = true, edoka = 1 WHERE dokumentstatusnr = 9021")
         SelectRow(form.C1Dokumenttypen, 902)
         Assert.Equal({9021}, Keys(form.C1DokumenttypStatus))
         Assert.Equal("nicht v.", form.Label8.Text)
         Assert.Equal("", form.TextBox2.Text)
         Assert.False(form.CheckBox2.Checked)
+        ' The DOCM group keeps the entry of the first status, which Speichern writes back.
+        Assert.True(form.cbboxedoka.Checked)
+        Assert.Equal("alt", form.txtBeschreibung.Text)
     End Sub
 
     <Fact>
@@ -128,6 +145,9 @@ Public Class FrmDocmSettingsTests
         Assert.False(form.CheckBox1.Checked)
         Assert.Equal({False, False, False}, {form.cbboxedoka.Checked, form.cbboxoutlook.Checked, form.cbboxclm.Checked})
         Assert.Equal("", form.txtBeschreibung.Text)
+
+        RenamedWhile("docm_parameter", Sub() ClickAndAnswer(Sub() SelectRow(form.C1DokumenttypStatus, 9011), "OK"))
+        Assert.Equal("", form.Label5.Text)
     End Sub
 
     <Fact>
@@ -156,10 +176,10 @@ Public Class FrmDocmSettingsTests
     <Fact>
     Public Sub DeleteDocm_DeactivatesOnlyAfterYes()
         SelectStatus(901, 9011)
-        ClickAndAnswer(form.Button2, "No")
+        ClickAndAnswer(AddressOf form.Button2.PerformClick, "No")
         Assert.Equal("t|t", Execute("SELECT concat_ws('|', aktiv, mutierer IS NULL) FROM docm_parameter WHERE dokumentstatusnr = 9011"))
 
-        ClickAndAnswer(form.Button2, "Yes")
+        ClickAndAnswer(AddressOf form.Button2.PerformClick, "Yes")
         Assert.Equal("f|77|t", Execute("SELECT concat_ws('|', aktiv, mutierer, mutiert_am > now() - interval '1 minute') FROM docm_parameter WHERE dokumentstatusnr = 9011"))
         SelectRow(form.C1DokumenttypStatus, 9012)
         SelectRow(form.C1DokumenttypStatus, 9011)
@@ -181,15 +201,23 @@ Public Class FrmDocmSettingsTests
         form.Button4.PerformClick()
         Assert.Equal("geaendert|t|1|0|77", Execute(
             "SELECT concat_ws('|', inhalt, aktiv, count(*) OVER (), ro, mutierer) FROM docm_loeschscript WHERE dokumenttypnr = 901"))
+
+        RenamedWhile("dokumentstatus", Sub() ClickAndAnswer(Sub() SelectRow(form.C1Dokumenttypen, 902), "OK"))
+        Assert.Equal("", form.Label8.Text)
+        form.TextBox2.Text = "falsch"
+        form.Button4.PerformClick()
+        Assert.Equal("geaendert", Execute("SELECT inhalt FROM docm_loeschscript WHERE dokumenttypnr = 901"))
+        SelectRow(form.C1Dokumenttypen, 901)
+        Assert.True(form.Button4.CanSelect)
     End Sub
 
     <Fact>
     Public Sub DeleteDeletionEntry_DeactivatesOnlyAfterYes()
         SelectRow(form.C1Dokumenttypen, 901)
-        ClickAndAnswer(form.Button3, "No")
+        ClickAndAnswer(AddressOf form.Button3.PerformClick, "No")
         Assert.Equal("t|t", Execute("SELECT concat_ws('|', aktiv, mutierer IS NULL) FROM docm_loeschscript WHERE dokumenttypnr = 901"))
 
-        ClickAndAnswer(form.Button3, "Yes")
+        ClickAndAnswer(AddressOf form.Button3.PerformClick, "Yes")
         Assert.Equal("f|77|t", Execute("SELECT concat_ws('|', aktiv, mutierer, mutiert_am > now() - interval '1 minute') FROM docm_loeschscript WHERE dokumenttypnr = 901"))
         SelectRow(form.C1Dokumenttypen, 902)
         SelectRow(form.C1Dokumenttypen, 901)
