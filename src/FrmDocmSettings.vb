@@ -40,8 +40,8 @@ Public Class FrmDocmSettings
             'diverse Felder aufzeichnen und ausgeben
             db1.Get_Loeschscript(CInt(C1Dokumenttypen.Columns(0).Value))
             GroupBox4.Enabled = True
-            ' The text "nicht v." is the marker Button4_Click tests to choose insert over update;
-            ' both must match exactly.
+            ' The text "nicht v." is the marker Button4_Click tests to choose insert over update,
+            ' and Button3_Click to do nothing; all must match exactly.
             If db1.dsDaten.Tables(0).Rows.Count = 0 Then
                 Label8.Text = "nicht v."
                 TextBox2.Text = ""
@@ -82,7 +82,7 @@ Public Class FrmDocmSettings
             db.Get_Dokumentstatus_docm(C1DokumenttypStatus.Columns(0).Value)
             GroupBox3.Enabled = True
             ' The text "(nicht vorhanden)" is the marker Button1_Click tests to choose insert over
-            ' update; Label2 then shows the selected status number instead.
+            ' update, and Button2_Click to do nothing; Label2 then shows the selected status number.
             If db.dsdatendocm.Tables(0).Rows.Count = 0 Then
                 Label2.Text = (C1DokumenttypStatus.Columns(0).Value).ToString
                 Label5.Text = "(nicht vorhanden)"
@@ -116,18 +116,19 @@ Public Class FrmDocmSettings
     End Sub
 
     ''' <summary>
-    ''' Deactivates rather than deletes: aktiv becomes False and editor and time are stamped. Needs
-    ''' the selected status to have an entry in dsdatendocm.
+    ''' Deactivates rather than deletes: aktiv becomes False and editor and time are stamped. Does
+    ''' nothing where the selected status has no entry ("(nicht vorhanden)").
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim l As MsgBoxResult
         l = MsgBox("Datensatz wirklich löschen?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
 
-        If l = MsgBoxResult.Yes Then
+        If l = MsgBoxResult.Yes AndAlso Label5.Text <> "(nicht vorhanden)" Then
             db.dsdatendocm.Tables(0).Rows(0)("aktiv") = False
             db.dsdatendocm.Tables(0).Rows(0)("mutiert_am") = Now
             db.dsdatendocm.Tables(0).Rows(0)("mutierer") = Mitarbeiternr
             db.Update_Daten()
+            Label5.Text = "(nicht vorhanden)"
         End If
     End Sub
 
@@ -197,6 +198,9 @@ Public Class FrmDocmSettings
 
         End If
         db.Update_Daten()
+        ' Reloaded, so that Label5 holds the key of the saved entry and a second save updates it.
+        db.Get_Dokumentstatus_docm(C1DokumenttypStatus.Columns(0).Value)
+        Label5.Text = db.dsdatendocm.Tables(0).Rows(0).Item(0).ToString
     End Sub
 
     Private Sub FrmDocmSettings_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
@@ -261,21 +265,25 @@ Public Class FrmDocmSettings
             End If
         End If
         db1.Update_Loeschscript()
-
+        ' Reloaded, so that Label8 holds the key of the saved entry and a second save updates it.
+        db1.Get_Loeschscript(CInt(C1Dokumenttypen.Columns(0).Value))
+        Label8.Text = db1.dsDaten.Tables(0).Rows(0).Item(0).ToString
     End Sub
 
     ''' <summary>
-    ''' Deactivates the deletion entry like Button2_Click; needs a loaded deletion row.
+    ''' Deactivates the deletion entry like Button2_Click; does nothing where there is none
+    ''' ("nicht v.").
     ''' </summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim l As MsgBoxResult
         l = MsgBox("Löscheintrag wirklich löschen=??", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
 
-        If l = MsgBoxResult.Yes Then
+        If l = MsgBoxResult.Yes AndAlso Label8.Text <> "nicht v." Then
             db1.dsDaten.Tables(0).Rows(0)("aktiv") = False
             db1.dsDaten.Tables(0).Rows(0)("mutiert_am") = Now
             db1.dsDaten.Tables(0).Rows(0)("mutierer") = Mitarbeiternr
             db1.Update_Loeschscript()
+            Label8.Text = "nicht v."
         End If
     End Sub
 End Class

@@ -157,6 +157,7 @@ Public Class FrmDocmSettingsTests
         form.cbboxclm.Checked = True
         form.txtBeschreibung.Text = "Neue Vorlage"
         form.Button1.PerformClick()
+        form.Button1.PerformClick()
         Assert.Equal("neu|t|1|0|1|0|0|Neue Vorlage|77|t", Execute(
             "SELECT concat_ws('|', parameter, aktiv, count(*) OVER (), ro, clm, edoka, outlook_addin, beschreibung, mutierer,
                     erstellt_am > now() - interval '1 minute' AND mutiert_am >= erstellt_am)
@@ -181,9 +182,11 @@ Public Class FrmDocmSettingsTests
 
         ClickAndAnswer(AddressOf form.Button2.PerformClick, "Yes")
         Assert.Equal("f|77|t", Execute("SELECT concat_ws('|', aktiv, mutierer, mutiert_am > now() - interval '1 minute') FROM docm_parameter WHERE dokumentstatusnr = 9011"))
+        Assert.Equal("(nicht vorhanden)", form.Label5.Text)
         SelectRow(form.C1DokumenttypStatus, 9012)
         SelectRow(form.C1DokumenttypStatus, 9011)
         Assert.Equal("(nicht vorhanden)", form.Label5.Text)
+        ClickAndAnswer(AddressOf form.Button2.PerformClick, "Yes")
     End Sub
 
     <Fact>
@@ -191,8 +194,9 @@ Public Class FrmDocmSettingsTests
         SelectRow(form.C1Dokumenttypen, 902)
         form.TextBox2.Text = "neu"
         form.Button4.PerformClick()
-        Assert.Equal("neu|0|77|t", Execute(
-            "SELECT concat_ws('|', inhalt, ro, mutierer, erstellt_am > now() - interval '1 minute' AND mutiert_am >= erstellt_am)
+        form.Button4.PerformClick()
+        Assert.Equal("neu|1|0|77|t", Execute(
+            "SELECT concat_ws('|', inhalt, count(*) OVER (), ro, mutierer, erstellt_am > now() - interval '1 minute' AND mutiert_am >= erstellt_am)
              FROM docm_loeschscript WHERE dokumenttypnr = 902 AND aktiv"))
 
         SelectRow(form.C1Dokumenttypen, 901)
@@ -219,9 +223,11 @@ Public Class FrmDocmSettingsTests
 
         ClickAndAnswer(AddressOf form.Button3.PerformClick, "Yes")
         Assert.Equal("f|77|t", Execute("SELECT concat_ws('|', aktiv, mutierer, mutiert_am > now() - interval '1 minute') FROM docm_loeschscript WHERE dokumenttypnr = 901"))
+        Assert.Equal("nicht v.", form.Label8.Text)
         SelectRow(form.C1Dokumenttypen, 902)
         SelectRow(form.C1Dokumenttypen, 901)
         Assert.Equal("nicht v.", form.Label8.Text)
+        ClickAndAnswer(AddressOf form.Button3.PerformClick, "Yes")
     End Sub
 
     <Fact>
