@@ -198,8 +198,9 @@ Public Class FrmDocmSettings
 
         End If
         db.Update_Daten()
-        ' Reloaded, so that Label5 holds the key of the saved entry and a second save updates it.
-        db.Get_Dokumentstatus_docm(C1DokumenttypStatus.Columns(0).Value)
+        ' Reloaded by the status of the saved entry (column 1), so that Label5 holds its key and a
+        ' second save updates it.
+        db.Get_Dokumentstatus_docm(db.dsdatendocm.Tables(0).Rows(0).Item(1))
         Label5.Text = db.dsdatendocm.Tables(0).Rows(0).Item(0).ToString
     End Sub
 
@@ -265,8 +266,9 @@ Public Class FrmDocmSettings
             End If
         End If
         db1.Update_Loeschscript()
-        ' Reloaded, so that Label8 holds the key of the saved entry and a second save updates it.
-        db1.Get_Loeschscript(CInt(C1Dokumenttypen.Columns(0).Value))
+        ' Reloaded by the document type of the saved entry (column 1), so that Label8 holds its key
+        ' and a second save updates it.
+        db1.Get_Loeschscript(db1.dsDaten.Tables(0).Rows(0).Item(1))
         Label8.Text = db1.dsDaten.Tables(0).Rows(0).Item(0).ToString
     End Sub
 
