@@ -28,7 +28,7 @@ Public Class FrmDocmSettings
     ''' reported and locks the deletion group, whose entry is still the previous type's, until a
     ''' load succeeds; any other exception is swallowed, leaving the controls as far as they got.
     ''' </summary>
-    Private Sub C1Dokumenttypen_RowColChange(sender As Object, e As c1.win.c1truedbgrid.RowColChangeEventArgs) Handles C1Dokumenttypen.RowColChange
+    Private Sub C1Dokumenttypen_RowColChange(sender As Object, e As C1.Win.C1TrueDBGrid.RowColChangeEventArgs) Handles C1Dokumenttypen.RowColChange
         Try
             Dim pos As Integer
             Dim i As Integer
@@ -73,7 +73,7 @@ Public Class FrmDocmSettings
         End Try
     End Sub
 
-    Private Sub C1DokumenttypStatus_RowColChange(sender As Object, e As c1.win.c1truedbgrid.RowColChangeEventArgs) Handles C1DokumenttypStatus.RowColChange
+    Private Sub C1DokumenttypStatus_RowColChange(sender As Object, e As C1.Win.C1TrueDBGrid.RowColChangeEventArgs) Handles C1DokumenttypStatus.RowColChange
         Try
             Dim pos As Integer
             Dim i As Integer
