@@ -30,10 +30,6 @@ Public Class FrmDocmSettings
     ''' </summary>
     Private Sub C1Dokumenttypen_RowColChange(sender As Object, e As C1.Win.C1TrueDBGrid.RowColChangeEventArgs) Handles C1Dokumenttypen.RowColChange
         Try
-            Dim pos As Integer
-            Dim i As Integer
-            i = CInt(C1Dokumenttypen.Columns(0).Value)
-
             db.Get_Dokumentstatus(CInt(C1Dokumenttypen.Columns(0).Value))
             C1DokumenttypStatus.DataSource = db.dsdaten1.Tables(0)
 
@@ -75,16 +71,12 @@ Public Class FrmDocmSettings
 
     Private Sub C1DokumenttypStatus_RowColChange(sender As Object, e As C1.Win.C1TrueDBGrid.RowColChangeEventArgs) Handles C1DokumenttypStatus.RowColChange
         Try
-            Dim pos As Integer
-            Dim i As Integer
-            i = CInt(C1DokumenttypStatus.Columns(0).Value)
-
             db.Get_Dokumentstatus_docm(C1DokumenttypStatus.Columns(0).Value)
             GroupBox3.Enabled = True
             ' The text "(nicht vorhanden)" is the marker Button1_Click tests to choose insert over
             ' update, and Button2_Click to do nothing; Label2 then shows the selected status number.
             If db.dsdatendocm.Tables(0).Rows.Count = 0 Then
-                Label2.Text = (C1DokumenttypStatus.Columns(0).Value).ToString
+                Label2.Text = C1DokumenttypStatus.Columns(0).Value.ToString
                 Label5.Text = "(nicht vorhanden)"
                 TextBox1.Text = ""
                 CheckBox1.Checked = False
