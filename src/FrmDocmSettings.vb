@@ -42,22 +42,19 @@ Public Class FrmDocmSettings
                 Label8.Text = "nicht v."
                 TextBox2.Text = ""
                 CheckBox2.Checked = False
-                cbboxedoka.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("EDOKA").ToString = "1")
-                cbboxoutlook.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("Outlook_Addin").ToString = "1")
-                cbboxclm.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("CLM").ToString = "1")
-                txtBeschreibung.Text = db.dsdatendocm.Tables(0).Rows(0).Item("Beschreibung").ToString
             Else
                 ' Item(0) is the entry key and column 7 the RO flag, stored as 1 or 0 and compared
-                ' as text. In both branches the source boxes show the DOCM entry of the status;
-                ' where it has none, Rows(0) throws and they stay cleared by its RowColChange.
+                ' as text.
                 Label8.Text = db1.dsDaten.Tables(0).Rows(0).Item(0).ToString
                 TextBox2.Text = db1.dsDaten.Tables(0).Rows(0).Item("inhalt")
                 CheckBox2.Checked = (db1.dsDaten.Tables(0).Rows(0).Item(7).ToString = "1")
-                cbboxclm.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("CLM").ToString = "1")
-                cbboxedoka.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("EDOKA").ToString = "1")
-                cbboxoutlook.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("Outlook_Addin").ToString = "1")
-                txtBeschreibung.Text = db.dsdatendocm.Tables(0).Rows(0).Item("Beschreibung").ToString
             End If
+            ' The source boxes show the DOCM entry of the status; where it has none, Rows(0) throws
+            ' and they stay cleared by its RowColChange.
+            cbboxclm.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("CLM").ToString = "1")
+            cbboxedoka.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("EDOKA").ToString = "1")
+            cbboxoutlook.Checked = (db.dsdatendocm.Tables(0).Rows(0).Item("Outlook_Addin").ToString = "1")
+            txtBeschreibung.Text = db.dsdatendocm.Tables(0).Rows(0).Item("Beschreibung").ToString
 
 
         Catch ex As NpgsqlException
