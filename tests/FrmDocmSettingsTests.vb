@@ -46,7 +46,7 @@ Public Class FrmDocmSettingsTests
     End Sub
 
     Private Shared Function Keys(grid As DataGridView) As List(Of Integer)
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CInt(r.Cells(0).Value)).ToList()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells(0).Value)).ToList()
     End Function
 
     Private Shared Sub SelectRow(grid As DataGridView, key As Integer)
